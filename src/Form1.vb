@@ -20,7 +20,7 @@ Public Class Form1
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(
             TxtSourceFolder.Text + "\", FileIO.SearchOption.SearchAllSubDirectories, "*.p12")
                 P12Fold = foundFile
-                P12Fold = P12Fold.Replace(TxtSourceFolder.Text + "\", "")
+                P12Fold = P12Fold.Replace(TxtSourceFolder.Text + IO.Path.DirectorySeparatorChar, "")
                 DGV_P12.Rows.Add(P12Fold)
 
             Next
@@ -34,7 +34,7 @@ Public Class Form1
             TxtSourceFolder.Text + "\", FileIO.SearchOption.SearchAllSubDirectories, "*.tq6")
 
                 Tq6Fold = foundFile
-                Tq6Fold = Tq6Fold.Replace(TxtSourceFolder.Text + "\", "")
+                Tq6Fold = Tq6Fold.Replace(TxtSourceFolder.Text + IO.Path.DirectorySeparatorChar, "")
                 DGV_TQ6.Rows.Add(Tq6Fold)
             Next
         Catch ex As Exception
@@ -215,9 +215,10 @@ Public Class Form1
             TxtSourceFolder.Text + "\", FileIO.SearchOption.SearchAllSubDirectories, "*.p12")
                 P12Fold = foundFile
                 ' Stores the path relative to the source folder, e.g. "C:\Program Files
-                ' (x86)\TrustedQSL\certs\a.p12" becomes "certs\a.p12". The copy code rebuilds both
+                ' (x86)\TrustedQSL\certs\a.p12" becomes "certs\a.p12" ("/" where the platform's
+                ' separator is "/", as GetFiles returns it). The copy code rebuilds both
                 ' full paths from this value.
-                P12Fold = P12Fold.Replace(TxtSourceFolder.Text + "\", "")
+                P12Fold = P12Fold.Replace(TxtSourceFolder.Text + IO.Path.DirectorySeparatorChar, "")
                 DGV_P12.Rows.Add(P12Fold)
 
             Next
@@ -231,7 +232,7 @@ Public Class Form1
             TxtSourceFolder.Text + "\", FileIO.SearchOption.SearchAllSubDirectories, "*.tq6")
 
                 Tq6Fold = foundFile
-                Tq6Fold = Tq6Fold.Replace(TxtSourceFolder.Text + "\", "")
+                Tq6Fold = Tq6Fold.Replace(TxtSourceFolder.Text + IO.Path.DirectorySeparatorChar, "")
                 DGV_TQ6.Rows.Add(Tq6Fold)
             Next
         Catch ex As Exception

@@ -117,4 +117,30 @@ Public Class FormTests
             Next
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CariListsRelativeNamesAndReplacesRows()
+        Dim first = MakeFiles(Path.Combine(Root, "first"), "b.p12", Path.Combine("certs", "a.p12"), Path.Combine("keys", "c.tq6"))
+        Dim second = MakeFiles(Path.Combine(Root, "second"), "d.tq6")
+        Using form As New Form1
+            form.Show()
+            Assert.Empty(Cari(form, first))
+            Assert.Equal({"b.p12", Path.Combine("certs", "a.p12")}, Names(form.Controls("DGV_P12")).OrderBy(Function(n) n.Length))
+            Assert.Equal({Path.Combine("keys", "c.tq6")}, Names(form.Controls("DGV_TQ6")))
+            Assert.Empty(Cari(form, second))
+            Assert.Empty(Names(form.Controls("DGV_P12")))
+            Assert.Equal({"d.tq6"}, Names(form.Controls("DGV_TQ6")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CariMessages()
+        Using form As New Form1
+            form.Show()
+            Assert.Equal({"Pada folder tersebut tidak ditemukan file p12 atau tq6"}, Cari(form, MakeFiles(Root, "catatan.txt")))
+            Environment.CurrentDirectory = Root
+            MakeFiles(Path.Combine(Root, "C:", "Program Files (x86)", "TrustedQSL"), "c.tq6")
+            Assert.Equal({"Teks Folder LOTW harus sama persis dengan aslinya"}, Cari(form, "C:\Program Files (x86)\TrustedQSL"))
+        End Using
+    End Sub
 End Class
