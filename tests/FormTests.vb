@@ -143,4 +143,43 @@ Public Class FormTests
             Assert.Equal({"Teks Folder LOTW harus sama persis dengan aslinya"}, Cari(form, "C:\Program Files (x86)\TrustedQSL"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CopyCopiesTickedFiles()
+        Dim source = MakeFiles(Path.Combine(Root, "lotw"), "b.p12", Path.Combine("certs", "a.p12"), Path.Combine("keys", "c.tq6"), "d.tq6")
+        Dim target = Path.Combine(Root, "backup")
+        Using form As New Form1
+            form.Show()
+            Cari(form, source)
+            For Each grid As DataGridView In {form.Controls("DGV_P12"), form.Controls("DGV_TQ6")}
+                For Each row As DataGridViewRow In grid.Rows
+                    If CStr(row.Cells(0).Value).Contains(Path.DirectorySeparatorChar) Then row.Cells(1).Value = True
+                Next
+            Next
+            form.Controls("TxtSelectedDrive").Text = "/"
+            form.Controls("TxtTargetFolder").Text = target.Substring(1)
+            Assert.Equal({"Proses selesai"}, Messages(Sub() CType(form.Controls("BtnCopy"), Button).PerformClick()))
+        End Using
+        Assert.Equal("isi " & Path.Combine("certs", "a.p12"), IO.File.ReadAllText(Path.Combine(target, "certs", "a.p12")))
+        Assert.Equal("isi " & Path.Combine("keys", "c.tq6"), IO.File.ReadAllText(Path.Combine(target, "keys", "c.tq6")))
+        Assert.Equal(2, Directory.GetFiles(target, "*", SearchOption.AllDirectories).Length)
+    End Sub
+
+    <Fact>
+    Public Sub CopyNeedsDriveAndFolder()
+        Dim source = MakeFiles(Path.Combine(Root, "lotw"), "a.p12")
+        Using form As New Form1
+            form.Show()
+            Cari(form, source)
+            CType(form.Controls("DGV_P12"), DataGridView).Rows(0).Cells(1).Value = True
+            Environment.CurrentDirectory = Root
+            For Each filled In {"TxtSelectedDrive", "TxtTargetFolder"}
+                form.Controls("TxtSelectedDrive").Text = ""
+                form.Controls("TxtTargetFolder").Text = ""
+                form.Controls(filled).Text = If(filled = "TxtSelectedDrive", Root & "/", "backup")
+                Assert.Equal({"Target Drive dan Folder tujuan harus diisi"}, Messages(Sub() CType(form.Controls("BtnCopy"), Button).PerformClick()))
+            Next
+        End Using
+        Assert.Single(Directory.GetFiles(Root, "*", SearchOption.AllDirectories))
+    End Sub
 End Class
