@@ -239,10 +239,11 @@ Public Class Form1
 
         End Try
         Try
-            ' If the first tq6 name still holds ":", the folder prefix was not stripped, so the
-            ' typed folder text differs from the path GetFiles returned. An empty grid makes
-            ' Rows(0) throw, which shows the not-found message. Only the tq6 grid is checked here.
-            If DGV_TQ6.Rows(0).Cells(0).Value.ToString.IndexOf(":") > -1 Then
+            ' If the first name still holds ":", the folder prefix was not stripped, so the
+            ' typed folder text differs from the path GetFiles returned. The tq6 grid is checked,
+            ' or the p12 grid when it has no tq6 file; when both are empty, Rows(0) throws, which
+            ' shows the not-found message.
+            If If(DGV_TQ6.Rows.Count > 0, DGV_TQ6, DGV_P12).Rows(0).Cells(0).Value.ToString.IndexOf(":") > -1 Then
 
                 MsgBox("Teks Folder LOTW harus sama persis dengan aslinya")
             End If
