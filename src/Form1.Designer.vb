@@ -50,10 +50,10 @@ Partial Class Form1
         Me.BtnCopy = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.ListBox1 = New System.Windows.Forms.ListBox()
-        Me.ADIF_Chk = New System.Windows.Forms.DataGridViewCheckBoxColumn()
-        Me.ADIF_filename = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.P12_Chk = New System.Windows.Forms.DataGridViewCheckBoxColumn()
+        Me.P12_Filename = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.BtnCari = New System.Windows.Forms.Button()
-        Me.EQSL_Filename = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.TQ6_Filename = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewCheckBoxColumn1 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         CType(Me.DGV_P12, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DGV_TQ6, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -104,7 +104,7 @@ Partial Class Form1
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DGV_P12.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.DGV_P12.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DGV_P12.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ADIF_filename, Me.ADIF_Chk})
+        Me.DGV_P12.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.P12_Filename, Me.P12_Chk})
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -138,7 +138,7 @@ Partial Class Form1
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DGV_TQ6.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle5
         Me.DGV_TQ6.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DGV_TQ6.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.EQSL_Filename, Me.DataGridViewCheckBoxColumn1})
+        Me.DGV_TQ6.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TQ6_Filename, Me.DataGridViewCheckBoxColumn1})
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle6.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -258,25 +258,25 @@ Partial Class Form1
         Me.ListBox1.Size = New System.Drawing.Size(335, 124)
         Me.ListBox1.TabIndex = 380
         '
-        'ADIF_Chk
+        'P12_Chk
         '
         DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle9.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         DataGridViewCellStyle9.NullValue = False
-        Me.ADIF_Chk.DefaultCellStyle = DataGridViewCellStyle9
-        Me.ADIF_Chk.HeaderText = "Select"
-        Me.ADIF_Chk.Name = "ADIF_Chk"
-        Me.ADIF_Chk.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.ADIF_Chk.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.ADIF_Chk.Width = 60
+        Me.P12_Chk.DefaultCellStyle = DataGridViewCellStyle9
+        Me.P12_Chk.HeaderText = "Select"
+        Me.P12_Chk.Name = "P12_Chk"
+        Me.P12_Chk.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.P12_Chk.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
+        Me.P12_Chk.Width = 60
         '
-        'ADIF_filename
+        'P12_Filename
         '
         DataGridViewCellStyle10.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ADIF_filename.DefaultCellStyle = DataGridViewCellStyle10
-        Me.ADIF_filename.HeaderText = "File p12"
-        Me.ADIF_filename.Name = "ADIF_filename"
-        Me.ADIF_filename.Width = 250
+        Me.P12_Filename.DefaultCellStyle = DataGridViewCellStyle10
+        Me.P12_Filename.HeaderText = "File p12"
+        Me.P12_Filename.Name = "P12_Filename"
+        Me.P12_Filename.Width = 250
         '
         'BtnCari
         '
@@ -287,13 +287,13 @@ Partial Class Form1
         Me.BtnCari.Text = "Cari"
         Me.BtnCari.UseVisualStyleBackColor = True
         '
-        'EQSL_Filename
+        'TQ6_Filename
         '
         DataGridViewCellStyle11.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.EQSL_Filename.DefaultCellStyle = DataGridViewCellStyle11
-        Me.EQSL_Filename.HeaderText = "File tq6"
-        Me.EQSL_Filename.Name = "EQSL_Filename"
-        Me.EQSL_Filename.Width = 300
+        Me.TQ6_Filename.DefaultCellStyle = DataGridViewCellStyle11
+        Me.TQ6_Filename.HeaderText = "File tq6"
+        Me.TQ6_Filename.Name = "TQ6_Filename"
+        Me.TQ6_Filename.Width = 300
         '
         'DataGridViewCheckBoxColumn1
         '
@@ -348,9 +348,9 @@ Partial Class Form1
     Friend WithEvents BtnCopy As Button
     Friend WithEvents Label1 As Label
     Friend WithEvents ListBox1 As ListBox
-    Friend WithEvents ADIF_filename As DataGridViewTextBoxColumn
-    Friend WithEvents ADIF_Chk As DataGridViewCheckBoxColumn
+    Friend WithEvents P12_Filename As DataGridViewTextBoxColumn
+    Friend WithEvents P12_Chk As DataGridViewCheckBoxColumn
     Friend WithEvents BtnCari As Button
-    Friend WithEvents EQSL_Filename As DataGridViewTextBoxColumn
+    Friend WithEvents TQ6_Filename As DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewCheckBoxColumn1 As DataGridViewCheckBoxColumn
 End Class
