@@ -47,10 +47,10 @@ Public Class Form1
         Dim X As Integer
         For X = 0 To DGV_P12.Rows.Count - 1
             If DGV_P12.Rows(X).Cells(1).Value = "True" Then
-                Dim AADIf As String
-                AADIf = TxtSourceFolder.Text + "\" & DGV_P12.Rows(X).Cells(0).Value
-                If My.Computer.FileSystem.FileExists(AADIf) Then
-                    My.Computer.FileSystem.CopyFile(AADIf,
+                Dim P12File As String
+                P12File = TxtSourceFolder.Text + "\" & DGV_P12.Rows(X).Cells(0).Value
+                If My.Computer.FileSystem.FileExists(P12File) Then
+                    My.Computer.FileSystem.CopyFile(P12File,
                         TxtSelectedDrive.Text & TxtTargetFolder.Text & "\" & DGV_P12.Rows(X).Cells(0).Value, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
                 End If
 
@@ -60,10 +60,10 @@ Public Class Form1
         Next
         For X = 0 To DGV_TQ6.Rows.Count - 1
             If DGV_TQ6.Rows(X).Cells(1).Value = "True" Then
-                Dim EQSLs As String
-                EQSLs = TxtSourceFolder.Text + "\" & DGV_TQ6.Rows(X).Cells(0).Value
-                If My.Computer.FileSystem.FileExists(EQSLs) Then
-                    My.Computer.FileSystem.CopyFile(EQSLs,
+                Dim Tq6File As String
+                Tq6File = TxtSourceFolder.Text + "\" & DGV_TQ6.Rows(X).Cells(0).Value
+                If My.Computer.FileSystem.FileExists(Tq6File) Then
+                    My.Computer.FileSystem.CopyFile(Tq6File,
                         TxtSelectedDrive.Text & TxtTargetFolder.Text & "\" & DGV_TQ6.Rows(X).Cells(0).Value, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
 
                 End If
@@ -120,14 +120,14 @@ Public Class Form1
             ' A ticked checkbox holds Boolean True, which compares equal to "True". An unticked or
             ' never-touched cell holds Nothing and is skipped.
             If DGV_P12.Rows(X).Cells(1).Value = "True" Then
-                Dim AADIf As String
-                AADIf = TxtSourceFolder.Text + "\" & DGV_P12.Rows(X).Cells(0).Value
+                Dim P12File As String
+                P12File = TxtSourceFolder.Text + "\" & DGV_P12.Rows(X).Cells(0).Value
                 ' Skips rows whose file has disappeared since the scan.
-                If My.Computer.FileSystem.FileExists(AADIf) Then
+                If My.Computer.FileSystem.FileExists(P12File) Then
                     ' Target is drive & folder & "\" & relative name, e.g. "E:\" & "Backup" & "\"
                     ' & "certs\a.p12" gives "E:\Backup\certs\a.p12". The drive text ends in "\",
                     ' so the folder must not start with one.
-                    My.Computer.FileSystem.CopyFile(AADIf,
+                    My.Computer.FileSystem.CopyFile(P12File,
                         TxtSelectedDrive.Text & TxtTargetFolder.Text & "\" & DGV_P12.Rows(X).Cells(0).Value, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
                 End If
 
@@ -138,10 +138,10 @@ Public Class Form1
         ' Copy file tq6 yang dipilih
         For X = 0 To DGV_TQ6.Rows.Count - 1
             If DGV_TQ6.Rows(X).Cells(1).Value = "True" Then
-                Dim EQSLs As String
-                EQSLs = TxtSourceFolder.Text + "\" & DGV_TQ6.Rows(X).Cells(0).Value
-                If My.Computer.FileSystem.FileExists(EQSLs) Then
-                    My.Computer.FileSystem.CopyFile(EQSLs,
+                Dim Tq6File As String
+                Tq6File = TxtSourceFolder.Text + "\" & DGV_TQ6.Rows(X).Cells(0).Value
+                If My.Computer.FileSystem.FileExists(Tq6File) Then
+                    My.Computer.FileSystem.CopyFile(Tq6File,
                         TxtSelectedDrive.Text & TxtTargetFolder.Text & "\" & DGV_TQ6.Rows(X).Cells(0).Value, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
                 End If
             End If
