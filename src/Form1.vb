@@ -72,7 +72,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub dgv_p12L_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV_P12.CellClick
+    Private Sub DGV_P12_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV_P12.CellClick
         If e.RowIndex > -1 Then
             ' Only clicks on the filename column (index 0) react. Clicks on the checkbox column
             ' are ignored.
@@ -90,7 +90,7 @@ Public Class Form1
             End If
         End If
     End Sub
-    Private Sub DGV_tq6_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV_TQ6.CellClick
+    Private Sub DGV_TQ6_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles DGV_TQ6.CellClick
 
         If e.RowIndex > -1 Then
             If e.ColumnIndex < 1 Then
